@@ -1771,7 +1771,7 @@ namespace ImageEnXLibrary
 		/// </summary>
 		public void Dispose()
 		{
-			this.Finalize() ;
+			typeof(IImageEnXEvents_EventProvider).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null) ;
 			// Without this, the runtime would also run Finalize later, repeating the cleanup a
 			// second time.
 			GC.SuppressFinalize(this) ;

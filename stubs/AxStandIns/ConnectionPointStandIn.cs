@@ -1,0 +1,73 @@
+// Stand-in for a COM connection point (IConnectionPoint), which Mono does not provide: the
+// outgoing-event side of the stand-in controls. Advise gives each sink a fresh cookie,
+// Unadvise removes it, and Fire calls the event on every advised sink.
+using System;
+using System.Collections.Generic;
+using System.Linq;
+using System.Runtime.InteropServices.ComTypes;
+
+namespace AxStandIns
+{
+    public sealed class ConnectionPointStandIn : IConnectionPoint
+    {
+        private readonly Guid eventInterfaceId;
+        private readonly Dictionary<int, object> sinks = new Dictionary<int, object>();
+        private int lastCookie;
+
+        public ConnectionPointStandIn(Guid eventInterfaceId)
+        {
+            this.eventInterfaceId = eventInterfaceId;
+        }
+
+        /// <summary>
+        /// As a COM connection point does, refuses a sink that does not implement the event
+        /// interface.
+        /// </summary>
+        public void Advise(object pUnkSink, out int pdwCookie)
+        {
+            if (EventInterface(pUnkSink) == null)
+            {
+                throw new InvalidCastException("The sink does not implement the event interface " + eventInterfaceId.ToString("B"));
+            }
+            pdwCookie = ++lastCookie;
+            sinks.Add(pdwCookie, pUnkSink);
+        }
+
+        public void Unadvise(int dwCookie)
+        {
+            sinks.Remove(dwCookie);
+        }
+
+        /// <summary>
+        /// Calls the event on every advised sink, through its event interface. A ref value that a
+        /// sink changes is written back into args, so the next sink and the caller see it.
+        /// </summary>
+        public void Fire(string eventName, params object[] args)
+        {
+            foreach (object sink in sinks.Values.ToArray())
+            {
+                EventInterface(sink).GetMethod(eventName).Invoke(sink, args);
+            }
+        }
+
+        public void GetConnectionInterface(out Guid pIID)
+        {
+            throw new NotSupportedException("GetConnectionInterface");
+        }
+
+        public void GetConnectionPointContainer(out IConnectionPointContainer ppCPC)
+        {
+            throw new NotSupportedException("GetConnectionPointContainer");
+        }
+
+        public void EnumConnections(out IEnumConnections ppEnum)
+        {
+            throw new NotSupportedException("EnumConnections");
+        }
+
+        private Type EventInterface(object sink)
+        {
+            return sink.GetType().GetInterfaces().FirstOrDefault(i => i.GUID == eventInterfaceId);
+        }
+    }
+}
