@@ -125,7 +125,7 @@ Module MdlMain
 			If MessageRotator.FaildToGetInternetConnection = True Then
 				MessageRotator.ShowAutoAdOrMessage(My.Application.Info.Title, MessageRotator.NextAdId, True, True, "", 0, , Nothing, , , "http://www.raltevel.com/WhyAmISeenThis.asp")
 			End If
-			Shell("C:\Program Files\Common Files\Renrovio Software\AutoUpdator\AutoUpdator.exe", vbNormalFocus)
+			Shell(My.Settings.AutoUpdatorPath, vbNormalFocus)
 		End If
 		End
 	End Sub

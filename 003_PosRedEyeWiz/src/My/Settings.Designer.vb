@@ -43,6 +43,18 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        '''<summary>
+        '''  The updater that EndProgram starts when an auto update was asked for.
+        '''</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("C:\Program Files\Common Files\Renrovio Software\AutoUpdator\AutoUpdator.exe")>  _
+        Public ReadOnly Property AutoUpdatorPath() As String
+            Get
+                Return CType(Me("AutoUpdatorPath"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
