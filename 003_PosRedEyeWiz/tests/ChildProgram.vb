@@ -27,9 +27,11 @@ Module ChildProgram
 		For Each Window As Form In Application.OpenForms.Cast(Of Form)().ToArray()
 			If TypeOf Window Is FrmMain Then
 				Continue For
-			ElseIf Window.GetType().Name = "MessageBoxForm" Then
+			End If
+			Dim Answer As Button = Window.Controls.OfType(Of Button)().FirstOrDefault(Function(Choice) Choice.Text.Replace("&", "") = If(Mode = "yes", "Yes", "No"))
+			If Answer IsNot Nothing Then
 				Console.WriteLine("question")
-				Window.Controls.OfType(Of Button)().First(Function(Answer) Answer.Text.Replace("&", "") = If(Mode = "yes", "Yes", "No")).PerformClick()
+				Answer.PerformClick()
 			ElseIf Window.Visible Then
 				Console.WriteLine("notice " & Window.Text)
 				Window.Close()

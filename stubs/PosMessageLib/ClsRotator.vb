@@ -3,8 +3,6 @@
 ' test sets it, and there is no ad to rotate to. ShowAutoAdOrMessage shows a plain notice window
 ' with the title and text it was given. Its parameter names are not in the files: they are named
 ' after what the one caller, MdlMain.EndProgram, passes.
-Imports System.Windows.Forms
-
 Namespace PosMessageLib
 
 	Public Class ClsRotator
@@ -18,12 +16,7 @@ Namespace PosMessageLib
 		End Property
 
 		Public Sub ShowAutoAdOrMessage(ByVal Title As String, ByVal AdId As Integer, ByVal ShowAd As Boolean, ByVal ShowMessage As Boolean, ByVal MessageText As String, ByVal Seconds As Integer, Optional ByVal Owner As Object = Nothing, Optional ByVal Picture As Object = Nothing, Optional ByVal LinkText As String = "", Optional ByVal LinkAddress As String = "", Optional ByVal WhyAmISeeingThisAddress As String = "")
-			Using Notice As New Form
-				Notice.Text = Title
-				Notice.StartPosition = FormStartPosition.CenterScreen
-				Notice.Controls.Add(New Label With {.Dock = DockStyle.Fill, .Text = MessageText & vbCrLf & WhyAmISeeingThisAddress})
-				Notice.ShowDialog()
-			End Using
+			MsgBox(MessageText & vbCrLf & WhyAmISeeingThisAddress, MsgBoxStyle.Information, Title)
 		End Sub
 
 	End Class
