@@ -71,3 +71,43 @@ namespace AxStandIns
         }
     }
 }
+
+namespace AxStandIns
+{
+    /// <summary>
+    /// A stand-in control's side of its events (IConnectionPointContainer): one connection point
+    /// for each event interface id it is given.
+    /// </summary>
+    public abstract class ConnectableControlStandIn : System.Windows.Forms.Control, IConnectionPointContainer
+    {
+        private readonly Dictionary<Guid, ConnectionPointStandIn> connectionPoints = new Dictionary<Guid, ConnectionPointStandIn>();
+
+        protected ConnectableControlStandIn(params Guid[] eventInterfaceIds)
+        {
+            foreach (Guid eventInterfaceId in eventInterfaceIds)
+            {
+                connectionPoints.Add(eventInterfaceId, new ConnectionPointStandIn(eventInterfaceId));
+            }
+        }
+
+        public void FindConnectionPoint(ref Guid riid, out IConnectionPoint ppCP)
+        {
+            ConnectionPointStandIn connectionPoint;
+            if (!connectionPoints.TryGetValue(riid, out connectionPoint))
+            {
+                throw new System.Runtime.InteropServices.COMException("No connection point for " + riid.ToString("B"), unchecked((int)0x80040200));
+            }
+            ppCP = connectionPoint;
+        }
+
+        public void EnumConnectionPoints(out IEnumConnectionPoints ppEnum)
+        {
+            throw new NotSupportedException("EnumConnectionPoints");
+        }
+
+        protected void Fire(Guid eventInterfaceId, string eventName, params object[] args)
+        {
+            connectionPoints[eventInterfaceId].Fire(eventName, args);
+        }
+    }
+}

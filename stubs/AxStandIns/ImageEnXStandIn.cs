@@ -4,8 +4,6 @@
 using System;
 using System.Collections.Generic;
 using System.Runtime.InteropServices;
-using System.Runtime.InteropServices.ComTypes;
-using System.Windows.Forms;
 
 namespace AxStandIns
 {
@@ -13,16 +11,14 @@ namespace AxStandIns
     /// The Guid is the class id that AxImageEnX asks for.
     /// </summary>
     [Guid("4511e6bb-be85-47a3-ba3d-cc0ce3824869")]
-    public class ImageEnXStandIn : Control, IConnectionPointContainer
+    public class ImageEnXStandIn : ConnectableControlStandIn
     {
         public static readonly Guid ImageEnXEventsId = new Guid("7FC1EC9C-4977-46EB-9F98-1CCFB10419C3");
         public static readonly Guid ImageEnMultiXEventsId = new Guid("563EE62D-AED0-4B5C-950F-8DDF345438B2");
 
-        private readonly Dictionary<Guid, ConnectionPointStandIn> connectionPoints = new Dictionary<Guid, ConnectionPointStandIn>
+        public ImageEnXStandIn() : base(ImageEnXEventsId, ImageEnMultiXEventsId)
         {
-            { ImageEnXEventsId, new ConnectionPointStandIn(ImageEnXEventsId) },
-            { ImageEnMultiXEventsId, new ConnectionPointStandIn(ImageEnMultiXEventsId) },
-        };
+        }
 
         /// <summary>
         /// At first every format of ImgX_FileType (1 to 25, and the DLL plug-ins, 0x1000).
@@ -37,21 +33,6 @@ namespace AxStandIns
         public void FileFormatRemove(int FileFormat)
         {
             supportedFileFormats.Remove(FileFormat);
-        }
-
-        public void FindConnectionPoint(ref Guid riid, out IConnectionPoint ppCP)
-        {
-            ConnectionPointStandIn connectionPoint;
-            if (!connectionPoints.TryGetValue(riid, out connectionPoint))
-            {
-                throw new COMException("No connection point for " + riid.ToString("B"), unchecked((int)0x80040200));
-            }
-            ppCP = connectionPoint;
-        }
-
-        public void EnumConnectionPoints(out IEnumConnectionPoints ppEnum)
-        {
-            throw new NotSupportedException("EnumConnectionPoints");
         }
     }
 }

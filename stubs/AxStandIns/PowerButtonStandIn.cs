@@ -2,24 +2,25 @@
 // here. A child window that draws its caption and raises Click through its connection point
 // when clicked; it keeps the properties that AxPowerButton reads while it runs.
 using System;
-using System.Collections.Generic;
 using System.Drawing;
 using System.Runtime.InteropServices;
-using System.Runtime.InteropServices.ComTypes;
 using System.Windows.Forms;
 
 namespace AxStandIns
 {
     [Guid("7a522184-0242-46b1-b866-9748ffae500b")]
-    public class PowerButtonStandIn : Control, IConnectionPointContainer
+    public class PowerButtonStandIn : ConnectableControlStandIn
     {
         /// <summary>
         /// The Guid that POWERBUTTONLib._DPowerButtonEvents carries.
         /// </summary>
         public static readonly Guid PowerButtonEventsId = new Guid("dcb0f6a8-ecb0-47d6-a239-c6c59ff60af4");
 
-        private readonly ConnectionPointStandIn events = new ConnectionPointStandIn(PowerButtonEventsId);
         private uint fontColor;
+
+        public PowerButtonStandIn() : base(PowerButtonEventsId)
+        {
+        }
 
         public string Caption
         {
@@ -50,27 +51,13 @@ namespace AxStandIns
         protected override void OnClick(EventArgs e)
         {
             base.OnClick(e);
-            events.Fire("Click");
+            Fire(PowerButtonEventsId, "Click");
         }
 
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
             TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, ColorTranslator.FromOle(unchecked((int)fontColor)), TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
-        }
-
-        public void FindConnectionPoint(ref Guid riid, out IConnectionPoint ppCP)
-        {
-            if (riid != PowerButtonEventsId)
-            {
-                throw new COMException("No connection point for " + riid.ToString("B"), unchecked((int)0x80040200));
-            }
-            ppCP = events;
-        }
-
-        public void EnumConnectionPoints(out IEnumConnectionPoints ppEnum)
-        {
-            throw new NotSupportedException("EnumConnectionPoints");
         }
     }
 }
