@@ -24,9 +24,10 @@ public sealed class AxPowerButtonTests : IDisposable
     }
 
     [Fact]
-    public void ClickOnTheControlReachesClickEvent()
+    public void ShownButtonPaintsAndItsClickReachesClickEvent()
     {
         form.Show();
+        form.Refresh();
         int clicks = 0;
         button.ClickEvent += (sender, e) => clicks++;
 

@@ -18,8 +18,13 @@ namespace AxStandIns
 
         private uint fontColor;
 
+        /// <summary>
+        /// The button has a back colour of its own: AxPowerButton asks the control for its colour,
+        /// so one taken from the host window would ask the host again, without end.
+        /// </summary>
         public PowerButtonStandIn() : base(PowerButtonEventsId)
         {
+            base.BackColor = SystemColors.Control;
         }
 
         public string Caption
