@@ -81,7 +81,7 @@ namespace AxStandIns
         /// </summary>
         public object GetOcx()
         {
-            return control == null ? null : ForwardingProxy.Wrap(control);
+            return ForwardingProxy.Wrap(control);
         }
 
         protected bool PropsValid()
@@ -120,7 +120,7 @@ namespace AxStandIns
 
         protected static object GetIPictureFromPicture(Image image)
         {
-            return image == null ? null : ForwardingProxy.Wrap(image);
+            return ForwardingProxy.Wrap(image);
         }
 
         protected static Image GetPictureFromIPicture(object picture)
@@ -130,7 +130,7 @@ namespace AxStandIns
 
         protected static object GetIFontFromFont(Font font)
         {
-            return font == null ? null : ForwardingProxy.Wrap(font);
+            return ForwardingProxy.Wrap(font);
         }
 
         protected static Font GetFontFromIFont(object font)
@@ -160,10 +160,7 @@ namespace AxStandIns
         {
             public ClsidAttribute(string clsid)
             {
-                Value = clsid;
             }
-
-            public string Value { get; private set; }
         }
 
         /// <summary>

@@ -1,9 +1,11 @@
-// Stand-in for a COM connection point (IConnectionPoint), which Mono does not provide: the
-// outgoing-event side of the stand-in controls. Advise gives each sink a fresh cookie,
-// Unadvise removes it, and Fire calls the event on every advised sink.
+// Stand-in for COM connection points (IConnectionPoint, and the IConnectionPointContainer of a
+// control), which Mono does not provide: the outgoing-event side of the stand-in controls.
+// Advise gives each sink a fresh cookie, Unadvise removes it, and Fire calls the event on every
+// advised sink.
 using System;
 using System.Collections.Generic;
 using System.Linq;
+using System.Runtime.InteropServices;
 using System.Runtime.InteropServices.ComTypes;
 
 namespace AxStandIns
@@ -70,10 +72,7 @@ namespace AxStandIns
             return sink.GetType().GetInterfaces().FirstOrDefault(i => i.GUID == eventInterfaceId);
         }
     }
-}
 
-namespace AxStandIns
-{
     /// <summary>
     /// A stand-in control's side of its events (IConnectionPointContainer): one connection point
     /// for each event interface id it is given.
@@ -95,7 +94,7 @@ namespace AxStandIns
             ConnectionPointStandIn connectionPoint;
             if (!connectionPoints.TryGetValue(riid, out connectionPoint))
             {
-                throw new System.Runtime.InteropServices.COMException("No connection point for " + riid.ToString("B"), unchecked((int)0x80040200));
+                throw new COMException("No connection point for " + riid.ToString("B"), unchecked((int)0x80040200));
             }
             ppCP = connectionPoint;
         }

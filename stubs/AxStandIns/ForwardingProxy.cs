@@ -22,7 +22,7 @@ namespace AxStandIns
 
         public static object Wrap(object target)
         {
-            return new ForwardingProxy(target).GetTransparentProxy();
+            return target == null ? null : new ForwardingProxy(target).GetTransparentProxy();
         }
 
         public static object Unwrap(object proxy)
