@@ -1,10 +1,13 @@
 // Stand-in for COM connection points (IConnectionPoint, and the IConnectionPointContainer of a
 // control), which Mono does not provide: the outgoing-event side of the stand-in controls.
 // Advise gives each sink a fresh cookie, Unadvise removes it, and Fire calls the event on every
-// advised sink.
+// advised sink. As under COM, where a sink's failure comes back to the control as an HRESULT and
+// never reaches the program's message loop, Fire catches what a sink's event throws, writes its
+// message to standard error, and goes on with the next sink.
 using System;
 using System.Collections.Generic;
 using System.Linq;
+using System.Reflection;
 using System.Runtime.InteropServices;
 using System.Runtime.InteropServices.ComTypes;
 
@@ -42,13 +45,21 @@ namespace AxStandIns
 
         /// <summary>
         /// Calls the event on every advised sink, through its event interface. A ref value that a
-        /// sink changes is written back into args, so the next sink and the caller see it.
+        /// sink changes is written back into args, so the next sink and the caller see it. What a
+        /// sink's event throws goes to standard error, not to the caller.
         /// </summary>
         public void Fire(string eventName, params object[] args)
         {
             foreach (object sink in sinks.Values.ToArray())
             {
-                EventInterface(sink).GetMethod(eventName).Invoke(sink, args);
+                try
+                {
+                    EventInterface(sink).GetMethod(eventName).Invoke(sink, args);
+                }
+                catch (TargetInvocationException e)
+                {
+                    Console.Error.WriteLine(eventName + ": " + e.InnerException.Message);
+                }
             }
         }
 
