@@ -62,6 +62,16 @@ public sealed class AxPowerButtonTests : IDisposable
     }
 
     [Fact]
+    public void BackColorSetBeforeTheWindowExistsReachesTheControl()
+    {
+        button.BackColor = Color.FromArgb(10, 20, 30);
+
+        form.Show();
+
+        Assert.Equal(Color.FromArgb(10, 20, 30), button.BackColor);
+    }
+
+    [Fact]
     public void BeforeTheWindowExistsOnlyBackColorAndEnabledWork()
     {
         Assert.Throws<ActiveXHost.InvalidActiveXStateException>(() => button.Caption);

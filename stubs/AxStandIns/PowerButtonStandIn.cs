@@ -20,11 +20,24 @@ namespace AxStandIns
 
         /// <summary>
         /// The button has a back colour of its own: AxPowerButton asks the control for its colour,
-        /// so one taken from the host window would ask the host again, without end.
+        /// so one read from the host window on each use would ask the host again, without end.
         /// </summary>
         public PowerButtonStandIn() : base(PowerButtonEventsId)
         {
             base.BackColor = SystemColors.Control;
+        }
+
+        /// <summary>
+        /// Put in its host, the button takes the host's colour once, as a control takes its
+        /// container's ambient colour, so a colour set on AxPowerButton before this existed holds.
+        /// </summary>
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            if (Parent != null)
+            {
+                base.BackColor = Parent.BackColor;
+            }
         }
 
         public string Caption
