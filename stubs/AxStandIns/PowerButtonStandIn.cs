@@ -18,18 +18,15 @@ namespace AxStandIns
 
         private uint fontColor;
 
-        /// <summary>
-        /// The button has a back colour of its own: AxPowerButton asks the control for its colour,
-        /// so one read from the host window on each use would ask the host again, without end.
-        /// </summary>
         public PowerButtonStandIn() : base(PowerButtonEventsId)
         {
-            base.BackColor = SystemColors.Control;
         }
 
         /// <summary>
-        /// Put in its host, the button takes the host's colour once, as a control takes its
-        /// container's ambient colour, so a colour set on AxPowerButton before this existed holds.
+        /// Put in its host, the button takes the host's colour once, as its own, as a control takes
+        /// its container's ambient colour, so a colour set on AxPowerButton before this existed
+        /// holds. It is not read from the host on each use: AxPowerButton asks the control for its
+        /// colour, so that would ask the host again, without end.
         /// </summary>
         protected override void OnParentChanged(EventArgs e)
         {
