@@ -10,7 +10,7 @@ namespace ImageEnXLibrary
     /// </summary>
     [ComImport]
     [Guid("8750375A-8460-4A02-BE5F-B87541277B36")]
-    [TypeLibType((short)4160)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IImageEnX
     {
         /// <summary>
