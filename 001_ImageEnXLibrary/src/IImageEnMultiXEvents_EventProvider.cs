@@ -27,13 +27,11 @@ namespace ImageEnXLibrary
                 // same handler twice therefore creates two sinks, and the handler is called once
                 // per sink.
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
                 // If Advise throws, the sink never reaches the list, so a later remove finds
                 // nothing for it.
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 // The cookie is the only value Unadvise accepts, so it is kept on the sink it
                 // belongs to.
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnProgressDelegate = handler;
 
                 // The list is the only record of live sinks; remove searches it to find the cookie
@@ -123,9 +121,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnViewChangeDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -200,9 +196,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnImageSelectDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -277,9 +271,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnDrawProgressDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -353,9 +345,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnClickDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -429,9 +419,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnDblClickDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -505,9 +493,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnKeyPressDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -581,9 +567,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnMouseDownDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -656,9 +640,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnMouseMoveDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -732,9 +714,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnMouseUpDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -807,9 +787,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnImageDeselectDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -883,9 +861,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnFinishWorkDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -959,9 +935,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnImageDrawDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -1034,9 +1008,7 @@ namespace ImageEnXLibrary
                     this.Init();
                 }
                 IImageEnMultiXEvents_SinkHelper sinkHelper = new IImageEnMultiXEvents_SinkHelper();
-                int cookie = 0;
-                m_ConnectionPoint.Advise(sinkHelper, out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OnBeforeImageDrawDelegate = handler;
 
                 m_aEventSinkHelpers.Add(sinkHelper);
@@ -1119,7 +1091,6 @@ namespace ImageEnXLibrary
 
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint cp = null;
             // These sixteen bytes are the identifier of the component's outgoing event interface.
             // The connection point is looked up by this exact value, so it must stay byte for byte
             // as it is.
@@ -1127,8 +1098,7 @@ namespace ImageEnXLibrary
             // If the container has no connection point for this identifier, COM interop turns the
             // failure into an exception. Init then leaves both fields null, and the add method
             // that called it throws before anything is subscribed.
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out cp);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)cp;
+            m_ConnectionPointContainer.FindConnectionPoint(ref g, out m_ConnectionPoint);
             // Init sets the connection point and the list together, and the remove methods clear
             // them together, so the two fields are either both null or both set. A null connection
             // point is what makes the next add call Init again.

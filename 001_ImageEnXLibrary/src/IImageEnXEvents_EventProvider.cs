@@ -13,14 +13,12 @@ namespace ImageEnXLibrary
 		/// </summary>
 		private void Init()
 		{
-			System.Runtime.InteropServices.ComTypes.IConnectionPoint tempConnectionPoint = null;
             // The 16 bytes are the GUID of the outgoing event interface the sinks implement.
             // FindConnectionPoint fails if the control does not expose a connection point for it.
             Guid tempGuid = new Guid(new byte[] { 0x9c, 0xEC, 0xc1, 0x7f, 0x77, 0x49, 0xeb, 0x46, 0x9f, 0x98, 0x1c, 0xcf, 0xb1, 0x04, 0x19, 0xc3});
             // The container must already have been set by the constructor. If the lookup fails,
             // Init leaves m_ConnectionPoint null, so the next add calls Init again.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tempGuid, out tempConnectionPoint);
-			this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint) tempConnectionPoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref tempGuid, out this.m_ConnectionPoint);
 			// One list holds every sink of every event kind. Its count decides when the connection
 			// point is released, so the connection stays open while any handler of any kind
 			// remains.
@@ -42,13 +40,11 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
 				// Advise runs before the helper is stored. If it throws, nothing is added to the
 				// list, and the connection point stays set up for a later add.
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
 				// The cookie is the only way to disconnect this one sink later; remove passes it
 				// back to Unadvise.
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnMouseWheelDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -115,9 +111,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnKeyDownDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -170,9 +164,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnVirtualKeyDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -225,9 +217,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnLayerNotifyDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -278,9 +268,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnProgressDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -331,9 +319,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnSelectObjectDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -384,9 +370,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnMeasureHintDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -438,9 +422,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnVectorialChangedDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -491,9 +473,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnDragLenEndDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -544,9 +524,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnViewChangeDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -597,9 +575,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnImageChangeDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -650,9 +626,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnSelectionChangeDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -704,9 +678,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnSelectionChangingDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -757,9 +729,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnMouseInSelDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -810,9 +780,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnClickDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -863,9 +831,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnDblClickDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -916,9 +882,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnKeyPressDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -969,9 +933,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnNewObjectDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1023,9 +985,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnMouseMoveDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1076,9 +1036,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnMouseDownDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1129,9 +1087,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnMouseUpDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1182,9 +1138,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnKeyUpDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1235,9 +1189,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnSpecialKeyDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1288,9 +1240,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnTextKeyDownDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1341,9 +1291,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnDShowNewFrameDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1394,9 +1342,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnDShowEventDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1447,9 +1393,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnUserSelectObjectDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1500,9 +1444,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnUserDeselectObjectDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1553,9 +1495,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnFinishWorkDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1606,9 +1546,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnActivateTextEditDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1659,9 +1597,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnDeactivateTextEditDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
@@ -1713,9 +1649,7 @@ namespace ImageEnXLibrary
 					this.Init() ;
 				}
 				IImageEnXEvents_SinkHelper tempSinkHelper = new IImageEnXEvents_SinkHelper() ;
-				int tempCookie  =0 ;
-				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempCookie) ;
-				tempSinkHelper.m_dwCookie = tempCookie;
+				this.m_ConnectionPoint.Advise(tempSinkHelper, out tempSinkHelper.m_dwCookie) ;
 				tempSinkHelper.m_OnBeforeVectorialChangedDelegate = myDelegate;
 				this.m_aEventSinkHelpers.Add(tempSinkHelper) ;
 			}
