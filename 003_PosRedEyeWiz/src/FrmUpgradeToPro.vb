@@ -12,15 +12,15 @@ Public Class FrmUpgradeToPro
 	End Sub
 
 
-	Private Sub AxPowerButton1_MouseEnterEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxPowerButton1.ClickEvent
+	Private Sub AxPowerButton1_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxPowerButton1.ClickEvent
 		Process.Start(MdlMain.LinkDownloadFreeTrial)
 	End Sub
 
-	Private Sub AxPowerButton2_MouseEnterEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxPowerButton2.ClickEvent
+	Private Sub AxPowerButton2_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxPowerButton2.ClickEvent
 		Process.Start(MdlMain.LinkPurchase)
 	End Sub
 
-	Private Sub AxPowerButton3_MouseEnterEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxPowerButton3.ClickEvent
+	Private Sub AxPowerButton3_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxPowerButton3.ClickEvent
 		Me.Hide()
 		Me.Close()
 	End Sub
