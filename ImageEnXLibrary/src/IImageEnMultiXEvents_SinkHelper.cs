@@ -6,12 +6,12 @@ namespace ImageEnXLibrary
     [ClassInterface(ClassInterfaceType.None)]
     public sealed partial class IImageEnMultiXEvents_SinkHelper
     {
-        public void OnProgress(int a)
+        public void OnProgress(int Percent)
         {
             // A sink method with no attached handler simply ignores the event, so unhandled
             // notifications are dropped instead of raising an error.
             if (m_OnProgressDelegate != null)
-                m_OnProgressDelegate(a);
+                m_OnProgressDelegate(Percent);
         }
 
         public void OnViewChange(int a)
@@ -48,32 +48,32 @@ namespace ImageEnXLibrary
         /// The ref parameter goes straight to the handler by reference, so a key the handler
         /// changes reaches the caller unchanged by this method.
         /// </summary>
-        public void OnKeyPress(ref short a)
+        public void OnKeyPress(ref short Key)
         {
             if (m_OnKeyPressDelegate != null)
-                m_OnKeyPressDelegate(ref a);
+                m_OnKeyPressDelegate(ref Key);
         }
 
         /// <summary>
         /// Button, Shift text and the x and y position are passed through unchanged in the order
         /// received.
         /// </summary>
-        public void OnMouseDown(int a, string b, int c, int d)
+        public void OnMouseDown(int Button, string Shift, int X, int Y)
         {
             if (m_OnMouseDownDelegate != null)
-                m_OnMouseDownDelegate(a, b, c, d);
+                m_OnMouseDownDelegate(Button, Shift, X, Y);
         }
 
-        public void OnMouseMove(string a, int b, int c)
+        public void OnMouseMove(string Shift, int X, int Y)
         {
             if (m_OnMouseMoveDelegate != null)
-                m_OnMouseMoveDelegate(a, b, c);
+                m_OnMouseMoveDelegate(Shift, X, Y);
         }
 
-        public void OnMouseUp(int a, string b, int c, int d)
+        public void OnMouseUp(int Button, string Shift, int X, int Y)
         {
             if (m_OnMouseUpDelegate != null)
-                m_OnMouseUpDelegate(a, b, c, d);
+                m_OnMouseUpDelegate(Button, Shift, X, Y);
         }
 
         public void OnImageDeselect(int a)

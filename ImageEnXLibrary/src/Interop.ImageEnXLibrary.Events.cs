@@ -41,16 +41,16 @@ namespace ImageEnXLibrary
     public delegate void IImageEnXEvents_OnBeforeVectorialChangedEventHandler();
 
     // Handlers of the ImageEnMultiX events, as IImageEnMultiXEvents_SinkHelper passes them on.
-    public delegate void IImageEnMultiXEvents_OnProgressEventHandler(int a);
+    public delegate void IImageEnMultiXEvents_OnProgressEventHandler(int Percent);
     public delegate void IImageEnMultiXEvents_OnViewChangeEventHandler(int a);
     public delegate void IImageEnMultiXEvents_OnImageSelectEventHandler(int a);
     public delegate void IImageEnMultiXEvents_OnDrawProgressEventHandler(int a, int b);
     public delegate void IImageEnMultiXEvents_OnClickEventHandler();
     public delegate void IImageEnMultiXEvents_OnDblClickEventHandler();
-    public delegate void IImageEnMultiXEvents_OnKeyPressEventHandler(ref short a);
-    public delegate void IImageEnMultiXEvents_OnMouseDownEventHandler(int a, string b, int c, int d);
-    public delegate void IImageEnMultiXEvents_OnMouseMoveEventHandler(string a, int b, int c);
-    public delegate void IImageEnMultiXEvents_OnMouseUpEventHandler(int a, string b, int c, int d);
+    public delegate void IImageEnMultiXEvents_OnKeyPressEventHandler(ref short Key);
+    public delegate void IImageEnMultiXEvents_OnMouseDownEventHandler(int Button, string Shift, int X, int Y);
+    public delegate void IImageEnMultiXEvents_OnMouseMoveEventHandler(string Shift, int X, int Y);
+    public delegate void IImageEnMultiXEvents_OnMouseUpEventHandler(int Button, string Shift, int X, int Y);
     public delegate void IImageEnMultiXEvents_OnImageDeselectEventHandler(int a);
     public delegate void IImageEnMultiXEvents_OnFinishWorkEventHandler();
     public delegate void IImageEnMultiXEvents_OnImageDrawEventHandler(int a, int b, int c, int d, int e, int f, int g, int h);
@@ -67,16 +67,16 @@ namespace ImageEnXLibrary
     [Guid("563EE62D-AED0-4B5C-950F-8DDF345438B2")]
     public interface IImageEnMultiXEvents
     {
-        void OnProgress(int a);
+        void OnProgress(int Percent);
         void OnViewChange(int a);
         void OnImageSelect(int a);
         void OnDrawProgress(int a, int b);
         void OnClick();
         void OnDblClick();
-        void OnKeyPress(ref short a);
-        void OnMouseDown(int a, string b, int c, int d);
-        void OnMouseMove(string a, int b, int c);
-        void OnMouseUp(int a, string b, int c, int d);
+        void OnKeyPress(ref short Key);
+        void OnMouseDown(int Button, string Shift, int X, int Y);
+        void OnMouseMove(string Shift, int X, int Y);
+        void OnMouseUp(int Button, string Shift, int X, int Y);
         void OnImageDeselect(int a);
         void OnFinishWork();
         void OnImageDraw(int a, int b, int c, int d, int e, int f, int g, int h);
