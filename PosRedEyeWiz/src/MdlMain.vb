@@ -68,7 +68,7 @@ Module MdlMain
 
 		' Only the major version is used. Title T at version 2.3 gives "T_2", so each major
 		' release gets its own key.
-		SoftwareRegKey = My.Application.Info.Title.ToString & "_" & My.Application.Info.Version.Major.ToString
+		SoftwareRegKey = My.Application.Info.Title & "_" & My.Application.Info.Version.Major.ToString
 		AppRegKey = SoftwareRegKey
 		' Filter entries are description|pattern pairs joined by bars. Every appended part except
 		' the last must end in a bar.
